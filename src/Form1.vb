@@ -1,6 +1,7 @@
 Public Class Form1
     Public NextScene As Boolean = False
     Public TCount As Integer
+    Public StartTime As Date
 
     Public Sub StartMessage()
         Label1.Text = "おっす。俺たけし。" & vbCrLf & _
@@ -18,6 +19,7 @@ Public Class Form1
         Face1.Left = Takeshi.Left
         Face1.Top = Takeshi.Top
         Face1.Visible = True
+        StartTime = Date.UtcNow
         Timer1.Enabled = True
         Button2.Visible = True
     End Sub
@@ -28,8 +30,8 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The form is centered horizontally and rests on the bottom edge of the working area.
-        Left = (My.Computer.Screen.WorkingArea.Width - Width) \ 2
-        Top = My.Computer.Screen.WorkingArea.Height - Height
+        Left = My.Computer.Screen.WorkingArea.Left + (My.Computer.Screen.WorkingArea.Width - Width) \ 2
+        Top = My.Computer.Screen.WorkingArea.Bottom - Height
     End Sub
 
     Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
@@ -37,9 +39,9 @@ Public Class Form1
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        TCount = TCount + 1
-        ' Timer1 keeps the default 100 ms interval, so 1800 ticks is about three minutes. Past
-        ' that, the annoyed scene runs instead of waiting for Button2.
+        TCount = (Date.UtcNow - StartTime).TotalMilliseconds \ 100
+        ' TCount counts tenths of a second since Timer1 started, read from the clock since ticks come
+        ' late, so 1800 is three minutes. Past that, the annoyed scene runs instead of waiting for Button2.
         If TCount > 1800 Then
             PunPun()
         End If
@@ -53,7 +55,7 @@ Public Class Form1
         NextScene = False
         Button2.Visible = False
 
-        ' Each tick is 100 ms, so 600 ticks is one minute and 600 To 609 gives a one-second window
+        ' TCount is in tenths of a second, so 600 is one minute and 600 To 609 gives a one-second window
         ' for the thank-you reply.
         Select Case TCount
             Case 0 To 599
@@ -79,10 +81,11 @@ Public Class Form1
 
     Sub WaitScene()
         ' This is cleared first so an earlier click does not skip this scene. The loop exits only
-        ' on the next Button1 click.
+        ' on the next Button1 click; closing the form ends the program instead.
         NextScene = False
         Do Until NextScene = True
             Application.DoEvents()
+            If IsDisposed Then End
         Loop
     End Sub
 
@@ -91,8 +94,8 @@ Public Class Form1
         Me.Hide()
         Form2.Show()
         Form2.TopMost = True
-        Form2.Left = (My.Computer.Screen.WorkingArea.Width - Form2.Width) \ 2
-        Form2.Top = My.Computer.Screen.WorkingArea.Height - Form2.Height
+        Form2.Left = My.Computer.Screen.WorkingArea.Left + (My.Computer.Screen.WorkingArea.Width - Form2.Width) \ 2
+        Form2.Top = My.Computer.Screen.WorkingArea.Bottom - Form2.Height
         Form2.Label1.Text = "ねぇ！" & vbCrLf & _
                             "それわざとでしょ。"
         ' This lets Form2 repaint before Sleep blocks the UI thread; otherwise the new text would

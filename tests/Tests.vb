@@ -2,6 +2,7 @@
 ' My.MyApplication in a child process of its own, since the program ends itself with End.
 Module Tests
     Private passed, failed As Integer
+    Private holdUntil As Date
     Private Const Early As String = "うわ～ん、まだ眠いよう！" & vbCrLf & "起こすのが早いじゃないか！"
     Private Const Late As String = "うわ～ん、なんで起こしてくれなかったんだよう！アニメのオープニングみのがしちゃったじゃないか！"
 
@@ -12,6 +13,8 @@ Module Tests
         Expect("wake 600 thanks", 2)
         Expect("wake 609 thanks", 2)
         Expect("wake 610 late", 2)
+        Expect("wake minute thanks", 2)
+        Expect("close", 0)
         Expect("never", 3)
         Console.WriteLine(passed & " passed, " & failed & " failed")
         Return If(failed = 0, 0, 1)
@@ -28,7 +31,7 @@ Module Tests
         info.UseShellExecute = False
         info.RedirectStandardOutput = True
         Dim p = Process.Start(info)
-        If Not p.WaitForExit(30000) Then p.Kill() : p.WaitForExit()
+        If Not p.WaitForExit(90000) Then p.Kill() : p.WaitForExit()
         Dim lines = p.StandardOutput.ReadToEnd().Split(New String() {vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Dim ok = 0
         For Each line In lines
@@ -48,7 +51,7 @@ Module Tests
         If args(0) = "start" Then
             steps.Add(Sub(f)
                           Dim area = Screen.PrimaryScreen.WorkingArea
-                          Check("start: Form1 rests at the bottom centre", f.Left = (area.Width - f.Width) \ 2 AndAlso f.Top = area.Height - f.Height)
+                          Check("start: Form1 rests at the bottom centre", f.Left = area.Left + (area.Width - f.Width) \ 2 AndAlso f.Top = area.Bottom - f.Height)
                           Check("start: first message with 次へ", f.Label1.Text.StartsWith("おっす。俺たけし。") AndAlso f.Button1.Text = "次へ")
                           f.Button1.PerformClick()
                       End Sub)
@@ -64,8 +67,10 @@ Module Tests
         ElseIf args(0) = "wake" Then
             steps.Add(clickNext)
             steps.Add(clickNext)
+            ' "minute" lets one real minute pass, while Timer1's ticks come late, before 起こす.
+            If args(1) = "minute" Then steps.Add(Sub(f) holdUntil = Date.UtcNow.AddSeconds(60))
             steps.Add(Sub(f)
-                          f.TCount = CInt(args(1))
+                          If args(1) <> "minute" Then f.TCount = CInt(args(1))
                           f.Button2.PerformClick()
                       End Sub)
             steps.Add(Sub(f)
@@ -78,6 +83,9 @@ Module Tests
                           Check("wake at " & args(1) & ": 終わり。 centred, then 次へ ends", f.Label1.Text = "終わり。" AndAlso f.Label1.TextAlign = ContentAlignment.MiddleCenter)
                           f.Button1.PerformClick()
                       End Sub)
+        ElseIf args(0) = "close" Then
+            ' Closes Form1, as Alt+F4 does, while the first scene waits for 次へ.
+            steps.Add(Sub(f) f.Close())
         Else
             steps.Add(clickNext)
             steps.Add(clickNext)
@@ -87,7 +95,7 @@ Module Tests
         Dim driver As New Timer With {.Interval = 300}
         AddHandler driver.Tick, Sub()
                                     Dim f = TryCast(Application.OpenForms("Form1"), Takeshi1Pun.Form1)
-                                    If f Is Nothing OrElse (done = 0 AndAlso f.Label1.Text = "") OrElse done = steps.Count Then Return
+                                    If f Is Nothing OrElse (done = 0 AndAlso f.Label1.Text = "") OrElse done = steps.Count OrElse Date.UtcNow < holdUntil Then Return
                                     done += 1
                                     f.BeginInvoke(steps(done - 1), f)
                                 End Sub
@@ -96,7 +104,7 @@ Module Tests
         Return 1
     End Function
 
-    ' Lets Form1's Timer1 pass 1800 ticks and checks each state that Form2 then shows.
+    ' Moves Form1's StartTime three minutes back and checks each state that Form2 then shows.
     Sub WatchForm2(ByVal f As Takeshi1Pun.Form1)
         Dim f2 = Takeshi1Pun.My.MyProject.Forms.Form2
         Dim expected() As String = {"True|ねぇ！" & vbCrLf & "それわざとでしょ。|False|False",
@@ -108,13 +116,13 @@ Module Tests
                                         Dim state = String.Join("|", f2.Label1.Visible, If(f2.Label1.Visible, f2.Label1.Text, ""), f2.PictureBox1.Visible, f2.Label2.Visible)
                                         If seen = 3 OrElse state <> expected(seen) Then Return
                                         seen += 1
-                                        Check("never woken: Form2 step " & seen & " after " & f.TCount & " ticks", f.TCount = 1801 AndAlso Not f.Visible AndAlso f2.Visible AndAlso
-                                              f2.Left = (area.Width - f2.Width) \ 2 AndAlso f2.Top = area.Height - f2.Height)
+                                        Check("never woken: Form2 step " & seen & " at " & f.TCount, f.TCount > 1800 AndAlso Not f.Visible AndAlso f2.Visible AndAlso
+                                              f2.Left = area.Left + (area.Width - f2.Width) \ 2 AndAlso f2.Top = area.Bottom - f2.Height)
                                     End Sub
         AddHandler f2.Label1.TextChanged, watch
         AddHandler f2.Label1.VisibleChanged, watch
         AddHandler f2.PictureBox1.VisibleChanged, watch
         AddHandler f2.Label2.VisibleChanged, watch
-        f.TCount = 1799
+        f.StartTime = f.StartTime.AddMinutes(-3)
     End Sub
 End Module
